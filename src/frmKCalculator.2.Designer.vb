@@ -1,0 +1,57 @@
+Partial Class frmKCalculator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbDecimalPlaces As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripStatusLabelReverseConversion As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelMemory As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TrigToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SinToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ASinToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ACosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ATanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents OpenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SaveToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents SaveAsToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents RadioCalculator As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioEditor As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckOnTop As System.Windows.Forms.CheckBox
+    Friend WithEvents TextFind As System.Windows.Forms.TextBox
+    Friend WithEvents TextReplace As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonReplace As System.Windows.Forms.Button
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripButtonCalendar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MonthCalendar1 As System.Windows.Forms.MonthCalendar
+    Friend WithEvents txtScrnRTF As System.Windows.Forms.RichTextBox
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ButtonClearReplace As System.Windows.Forms.Button
+    Friend WithEvents ButtonUndoReplace As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RTFContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents BoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItalicToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnderlineToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StrikethroughToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegularToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButtonHidePad As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripStatusLabelMode As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelWarning As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripButtonHideCalculator As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonOnTop As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonPasteClipboard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonCopyToClipboard As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripButtonWeb61 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenHelpFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutKCalculator3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmKCalculator
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtScreen As System.Windows.Forms.TextBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents ButtonEquals As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents ButtonMemoryRecall As System.Windows.Forms.Button
+    Friend WithEvents ButtonHide As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FunctionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DegreesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RadiansToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents LogELnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Log10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SqRootToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DecToHexToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HexToDecToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConvertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfigureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditParamterFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RebuildMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReverseConversionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabelDeg As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents ButtonXtoY As System.Windows.Forms.Button
+    Friend WithEvents ButtonPlusOrMinus As System.Windows.Forms.Button
+    Friend WithEvents ButtonInverse As System.Windows.Forms.Button
+    Friend WithEvents ButtonMemoryInsert As System.Windows.Forms.Button
+    Friend WithEvents ButtonMemoryClear As System.Windows.Forms.Button
+    Friend WithEvents ButtonMemoryPlus As System.Windows.Forms.Button
+    Friend WithEvents ButtonClear As System.Windows.Forms.Button
+    Friend WithEvents ButtonDel As System.Windows.Forms.Button
+    Friend WithEvents ButtonConv As System.Windows.Forms.Button
+End Class

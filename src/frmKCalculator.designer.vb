@@ -1,6 +1,853 @@
 Partial Class frmKCalculator
     Inherits System.Windows.Forms.Form
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmKCalculator))
+        Me.txtScreen = New System.Windows.Forms.TextBox()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.FunctionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DegreesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RadiansToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TrigToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SinToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TanToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ArcToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ASinToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ACosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ATanToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LogELnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Log10ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SqRootToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DecToHexToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HexToDecToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConvertToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConfigureToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditParamterFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RebuildMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ReverseConversionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenHelpFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.LaunchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutKCalculator3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.OpenToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.SaveToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.SaveAsToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonCalendar = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonHidePad = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonHideCalculator = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonOnTop = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonClear = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonPasteClipboard = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonCopyToClipboard = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButtonWeb61 = New System.Windows.Forms.ToolStripButton()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.ToolStripStatusLabelDeg = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelReverseConversion = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelMemory = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelMode = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelWarning = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Button7 = New System.Windows.Forms.Button()
+        Me.Button8 = New System.Windows.Forms.Button()
+        Me.Button9 = New System.Windows.Forms.Button()
+        Me.Button13 = New System.Windows.Forms.Button()
+        Me.ButtonClear = New System.Windows.Forms.Button()
+        Me.ButtonDel = New System.Windows.Forms.Button()
+        Me.ButtonMemoryClear = New System.Windows.Forms.Button()
+        Me.Button4 = New System.Windows.Forms.Button()
+        Me.Button5 = New System.Windows.Forms.Button()
+        Me.Button6 = New System.Windows.Forms.Button()
+        Me.Button15 = New System.Windows.Forms.Button()
+        Me.ButtonXtoY = New System.Windows.Forms.Button()
+        Me.ButtonInverse = New System.Windows.Forms.Button()
+        Me.ButtonMemoryRecall = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button3 = New System.Windows.Forms.Button()
+        Me.Button14 = New System.Windows.Forms.Button()
+        Me.ButtonPlusOrMinus = New System.Windows.Forms.Button()
+        Me.ButtonConv = New System.Windows.Forms.Button()
+        Me.ButtonMemoryInsert = New System.Windows.Forms.Button()
+        Me.Button10 = New System.Windows.Forms.Button()
+        Me.Button11 = New System.Windows.Forms.Button()
+        Me.ButtonEquals = New System.Windows.Forms.Button()
+        Me.Button16 = New System.Windows.Forms.Button()
+        Me.ButtonHide = New System.Windows.Forms.Button()
+        Me.cmbDecimalPlaces = New System.Windows.Forms.ComboBox()
+        Me.ButtonMemoryPlus = New System.Windows.Forms.Button()
+        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.TextFind = New System.Windows.Forms.TextBox()
+        Me.TextReplace = New System.Windows.Forms.TextBox()
+        Me.ButtonReplace = New System.Windows.Forms.Button()
+        Me.ButtonUndoReplace = New System.Windows.Forms.Button()
+        Me.ButtonClearReplace = New System.Windows.Forms.Button()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.RadioCalculator = New System.Windows.Forms.RadioButton()
+        Me.RadioEditor = New System.Windows.Forms.RadioButton()
+        Me.CheckOnTop = New System.Windows.Forms.CheckBox()
+        Me.MonthCalendar1 = New System.Windows.Forms.MonthCalendar()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
+        Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.MenuStrip1.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.StatusStrip1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.Panel5.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'txtScreen
+        '
+        Me.txtScreen.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtScreen.Font = New System.Drawing.Font("Courier New", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtScreen.Location = New System.Drawing.Point(0, 49)
+        Me.txtScreen.Multiline = True
+        Me.txtScreen.Name = "txtScreen"
+        Me.txtScreen.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtScreen.Size = New System.Drawing.Size(640, 179)
+        Me.txtScreen.TabIndex = 0
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FunctionsToolStripMenuItem, Me.ConvertToolStripMenuItem, Me.HelpToolStripMenuItem1})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(640, 24)
+        Me.MenuStrip1.TabIndex = 1
+        '
+        'FunctionsToolStripMenuItem
+        '
+        Me.FunctionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DegreesToolStripMenuItem, Me.RadiansToolStripMenuItem, Me.ToolStripSeparator2, Me.PiToolStripMenuItem, Me.TrigToolStripMenuItem, Me.ToolStripSeparator3, Me.LogELnToolStripMenuItem, Me.Log10ToolStripMenuItem, Me.SqRootToolStripMenuItem, Me.ToolStripSeparator4, Me.DecToHexToolStripMenuItem, Me.HexToDecToolStripMenuItem})
+        Me.FunctionsToolStripMenuItem.Name = "FunctionsToolStripMenuItem"
+        Me.FunctionsToolStripMenuItem.Text = "&Functions"
+        '
+        'DegreesToolStripMenuItem
+        '
+        Me.DegreesToolStripMenuItem.Checked = True
+        Me.DegreesToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.DegreesToolStripMenuItem.Name = "DegreesToolStripMenuItem"
+        Me.DegreesToolStripMenuItem.Text = "Degrees"
+        '
+        'RadiansToolStripMenuItem
+        '
+        Me.RadiansToolStripMenuItem.Name = "RadiansToolStripMenuItem"
+        Me.RadiansToolStripMenuItem.Text = "Radians"
+        '
+        'PiToolStripMenuItem
+        '
+        Me.PiToolStripMenuItem.Name = "PiToolStripMenuItem"
+        Me.PiToolStripMenuItem.Text = "Pi"
+        '
+        'TrigToolStripMenuItem
+        '
+        Me.TrigToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SinToolStripMenuItem, Me.CosToolStripMenuItem, Me.TanToolStripMenuItem, Me.ArcToolStripMenuItem})
+        Me.TrigToolStripMenuItem.Name = "TrigToolStripMenuItem"
+        Me.TrigToolStripMenuItem.Text = "Trig"
+        '
+        'SinToolStripMenuItem
+        '
+        Me.SinToolStripMenuItem.Name = "SinToolStripMenuItem"
+        Me.SinToolStripMenuItem.Text = "Sin"
+        '
+        'CosToolStripMenuItem
+        '
+        Me.CosToolStripMenuItem.Name = "CosToolStripMenuItem"
+        Me.CosToolStripMenuItem.Text = "Cos"
+        '
+        'TanToolStripMenuItem
+        '
+        Me.TanToolStripMenuItem.Name = "TanToolStripMenuItem"
+        Me.TanToolStripMenuItem.Text = "Tan"
+        '
+        'ArcToolStripMenuItem
+        '
+        Me.ArcToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ASinToolStripMenuItem, Me.ACosToolStripMenuItem, Me.ATanToolStripMenuItem})
+        Me.ArcToolStripMenuItem.Name = "ArcToolStripMenuItem"
+        Me.ArcToolStripMenuItem.Text = "Arc"
+        '
+        'ASinToolStripMenuItem
+        '
+        Me.ASinToolStripMenuItem.Name = "ASinToolStripMenuItem"
+        Me.ASinToolStripMenuItem.Text = "ASin"
+        '
+        'ACosToolStripMenuItem
+        '
+        Me.ACosToolStripMenuItem.Name = "ACosToolStripMenuItem"
+        Me.ACosToolStripMenuItem.Text = "ACos"
+        '
+        'ATanToolStripMenuItem
+        '
+        Me.ATanToolStripMenuItem.Name = "ATanToolStripMenuItem"
+        Me.ATanToolStripMenuItem.Text = "ATan"
+        '
+        'LogELnToolStripMenuItem
+        '
+        Me.LogELnToolStripMenuItem.Name = "LogELnToolStripMenuItem"
+        Me.LogELnToolStripMenuItem.Text = "LogE (Ln)"
+        '
+        'Log10ToolStripMenuItem
+        '
+        Me.Log10ToolStripMenuItem.Name = "Log10ToolStripMenuItem"
+        Me.Log10ToolStripMenuItem.Text = "Log10"
+        '
+        'SqRootToolStripMenuItem
+        '
+        Me.SqRootToolStripMenuItem.Name = "SqRootToolStripMenuItem"
+        Me.SqRootToolStripMenuItem.Text = "Square Root"
+        '
+        'DecToHexToolStripMenuItem
+        '
+        Me.DecToHexToolStripMenuItem.Name = "DecToHexToolStripMenuItem"
+        Me.DecToHexToolStripMenuItem.Text = "Dec to Hex"
+        '
+        'HexToDecToolStripMenuItem
+        '
+        Me.HexToDecToolStripMenuItem.Name = "HexToDecToolStripMenuItem"
+        Me.HexToDecToolStripMenuItem.Text = "Hex to Dec"
+        '
+        'ConvertToolStripMenuItem
+        '
+        Me.ConvertToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfigureToolStripMenuItem, Me.ReverseConversionToolStripMenuItem, Me.ToolStripSeparator5})
+        Me.ConvertToolStripMenuItem.Name = "ConvertToolStripMenuItem"
+        Me.ConvertToolStripMenuItem.Text = "&Convert"
+        '
+        'ConfigureToolStripMenuItem
+        '
+        Me.ConfigureToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditParamterFileToolStripMenuItem, Me.RebuildMenuToolStripMenuItem})
+        Me.ConfigureToolStripMenuItem.Name = "ConfigureToolStripMenuItem"
+        Me.ConfigureToolStripMenuItem.Text = "Configure"
+        '
+        'EditParamterFileToolStripMenuItem
+        '
+        Me.EditParamterFileToolStripMenuItem.Name = "EditParamterFileToolStripMenuItem"
+        Me.EditParamterFileToolStripMenuItem.Text = "Edit Parameter File"
+        '
+        'RebuildMenuToolStripMenuItem
+        '
+        Me.RebuildMenuToolStripMenuItem.Name = "RebuildMenuToolStripMenuItem"
+        Me.RebuildMenuToolStripMenuItem.Text = "Rebuild Menu"
+        '
+        'ReverseConversionToolStripMenuItem
+        '
+        Me.ReverseConversionToolStripMenuItem.Name = "ReverseConversionToolStripMenuItem"
+        Me.ReverseConversionToolStripMenuItem.Text = "Reverse Conversion"
+        '
+        'HelpToolStripMenuItem1
+        '
+        Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenHelpFileToolStripMenuItem, Me.LaunchToolStripMenuItem, Me.AboutKCalculator3ToolStripMenuItem})
+        Me.HelpToolStripMenuItem1.Name = "HelpToolStripMenuItem1"
+        Me.HelpToolStripMenuItem1.Text = "&Help"
+        '
+        'OpenHelpFileToolStripMenuItem
+        '
+        Me.OpenHelpFileToolStripMenuItem.Name = "OpenHelpFileToolStripMenuItem"
+        Me.OpenHelpFileToolStripMenuItem.Text = "Open Help File"
+        '
+        'LaunchToolStripMenuItem
+        '
+        Me.LaunchToolStripMenuItem.Name = "LaunchToolStripMenuItem"
+        Me.LaunchToolStripMenuItem.Text = "Web Site"
+        '
+        'AboutKCalculator3ToolStripMenuItem
+        '
+        Me.AboutKCalculator3ToolStripMenuItem.Name = "AboutKCalculator3ToolStripMenuItem"
+        Me.AboutKCalculator3ToolStripMenuItem.Text = "About"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        '
+        'ToolStripSeparator4
+        '
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        '
+        'ToolStripSeparator5
+        '
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripButton, Me.SaveToolStripButton, Me.SaveAsToolStripButton, Me.toolStripSeparator, Me.ToolStripButton1, Me.ToolStripButtonCalendar, Me.ToolStripButtonHidePad, Me.ToolStripButtonHideCalculator, Me.ToolStripButtonOnTop, Me.ToolStripButtonClear, Me.ToolStripButtonPasteClipboard, Me.ToolStripButtonCopyToClipboard, Me.ToolStripSeparator6, Me.ToolStripButtonWeb61})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(640, 25)
+        Me.ToolStrip1.TabIndex = 2
+        '
+        'OpenToolStripButton
+        '
+        Me.OpenToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.OpenToolStripButton.Name = "OpenToolStripButton"
+        Me.OpenToolStripButton.Text = "Open"
+        '
+        'SaveToolStripButton
+        '
+        Me.SaveToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.SaveToolStripButton.Name = "SaveToolStripButton"
+        Me.SaveToolStripButton.Text = "Save"
+        '
+        'SaveAsToolStripButton
+        '
+        Me.SaveAsToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.SaveAsToolStripButton.Name = "SaveAsToolStripButton"
+        Me.SaveAsToolStripButton.Text = "Save As"
+        '
+        'toolStripSeparator
+        '
+        Me.toolStripSeparator.Name = "toolStripSeparator"
+        '
+        'ToolStripButton1
+        '
+        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButton1.Name = "ToolStripButton1"
+        Me.ToolStripButton1.Text = "Reload"
+        '
+        'ToolStripButtonCalendar
+        '
+        Me.ToolStripButtonCalendar.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonCalendar.Name = "ToolStripButtonCalendar"
+        Me.ToolStripButtonCalendar.Text = "Calendar"
+        '
+        'ToolStripButtonHidePad
+        '
+        Me.ToolStripButtonHidePad.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonHidePad.Name = "ToolStripButtonHidePad"
+        Me.ToolStripButtonHidePad.Text = "Keypad"
+        '
+        'ToolStripButtonHideCalculator
+        '
+        Me.ToolStripButtonHideCalculator.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonHideCalculator.Name = "ToolStripButtonHideCalculator"
+        Me.ToolStripButtonHideCalculator.Text = "Hide"
+        '
+        'ToolStripButtonOnTop
+        '
+        Me.ToolStripButtonOnTop.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonOnTop.Name = "ToolStripButtonOnTop"
+        Me.ToolStripButtonOnTop.Text = "On Top"
+        '
+        'ToolStripButtonClear
+        '
+        Me.ToolStripButtonClear.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonClear.Name = "ToolStripButtonClear"
+        Me.ToolStripButtonClear.Text = "Clear"
+        '
+        'ToolStripButtonPasteClipboard
+        '
+        Me.ToolStripButtonPasteClipboard.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonPasteClipboard.Name = "ToolStripButtonPasteClipboard"
+        Me.ToolStripButtonPasteClipboard.Text = "Paste"
+        '
+        'ToolStripButtonCopyToClipboard
+        '
+        Me.ToolStripButtonCopyToClipboard.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonCopyToClipboard.Name = "ToolStripButtonCopyToClipboard"
+        Me.ToolStripButtonCopyToClipboard.Text = "Copy"
+        '
+        'ToolStripSeparator6
+        '
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        '
+        'ToolStripButtonWeb61
+        '
+        Me.ToolStripButtonWeb61.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonWeb61.Name = "ToolStripButtonWeb61"
+        Me.ToolStripButtonWeb61.Text = "Web"
+        '
+        'StatusStrip1
+        '
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabelDeg, Me.ToolStripStatusLabelReverseConversion, Me.ToolStripStatusLabelMemory, Me.ToolStripStatusLabelMode, Me.ToolStripStatusLabel1, Me.ToolStripStatusLabelWarning})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 339)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(640, 22)
+        Me.StatusStrip1.TabIndex = 3
+        '
+        'ToolStripStatusLabelDeg
+        '
+        Me.ToolStripStatusLabelDeg.Name = "ToolStripStatusLabelDeg"
+        Me.ToolStripStatusLabelDeg.Text = "Deg"
+        '
+        'ToolStripStatusLabelReverseConversion
+        '
+        Me.ToolStripStatusLabelReverseConversion.Name = "ToolStripStatusLabelReverseConversion"
+        Me.ToolStripStatusLabelReverseConversion.Text = ""
+        '
+        'ToolStripStatusLabelMemory
+        '
+        Me.ToolStripStatusLabelMemory.Name = "ToolStripStatusLabelMemory"
+        Me.ToolStripStatusLabelMemory.Text = ""
+        '
+        'ToolStripStatusLabelMode
+        '
+        Me.ToolStripStatusLabelMode.Name = "ToolStripStatusLabelMode"
+        Me.ToolStripStatusLabelMode.Text = ""
+        '
+        'ToolStripStatusLabel1
+        '
+        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
+        Me.ToolStripStatusLabel1.Text = ""
+        '
+        'ToolStripStatusLabelWarning
+        '
+        Me.ToolStripStatusLabelWarning.Name = "ToolStripStatusLabelWarning"
+        Me.ToolStripStatusLabelWarning.Text = ""
+        Me.ToolStripStatusLabelWarning.Visible = False
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Controls.Add(Me.Button7)
+        Me.Panel1.Controls.Add(Me.Button8)
+        Me.Panel1.Controls.Add(Me.Button9)
+        Me.Panel1.Controls.Add(Me.Button13)
+        Me.Panel1.Controls.Add(Me.ButtonClear)
+        Me.Panel1.Controls.Add(Me.ButtonDel)
+        Me.Panel1.Controls.Add(Me.ButtonMemoryClear)
+        Me.Panel1.Controls.Add(Me.Button4)
+        Me.Panel1.Controls.Add(Me.Button5)
+        Me.Panel1.Controls.Add(Me.Button6)
+        Me.Panel1.Controls.Add(Me.Button15)
+        Me.Panel1.Controls.Add(Me.ButtonXtoY)
+        Me.Panel1.Controls.Add(Me.ButtonInverse)
+        Me.Panel1.Controls.Add(Me.ButtonMemoryRecall)
+        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.Button2)
+        Me.Panel1.Controls.Add(Me.Button3)
+        Me.Panel1.Controls.Add(Me.Button14)
+        Me.Panel1.Controls.Add(Me.ButtonPlusOrMinus)
+        Me.Panel1.Controls.Add(Me.ButtonConv)
+        Me.Panel1.Controls.Add(Me.ButtonMemoryInsert)
+        Me.Panel1.Controls.Add(Me.Button10)
+        Me.Panel1.Controls.Add(Me.Button11)
+        Me.Panel1.Controls.Add(Me.ButtonEquals)
+        Me.Panel1.Controls.Add(Me.Button16)
+        Me.Panel1.Controls.Add(Me.ButtonHide)
+        Me.Panel1.Controls.Add(Me.cmbDecimalPlaces)
+        Me.Panel1.Controls.Add(Me.ButtonMemoryPlus)
+        Me.Panel1.Location = New System.Drawing.Point(0, 228)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(340, 108)
+        Me.Panel1.TabIndex = 4
+        '
+        'Button7
+        '
+        Me.Button7.Location = New System.Drawing.Point(3, 3)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(45, 24)
+        Me.Button7.TabIndex = 5
+        Me.Button7.Text = "7"
+        Me.Button7.UseVisualStyleBackColor = True
+        '
+        'Button8
+        '
+        Me.Button8.Location = New System.Drawing.Point(51, 3)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(45, 24)
+        Me.Button8.TabIndex = 6
+        Me.Button8.Text = "8"
+        Me.Button8.UseVisualStyleBackColor = True
+        '
+        'Button9
+        '
+        Me.Button9.Location = New System.Drawing.Point(99, 3)
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(45, 24)
+        Me.Button9.TabIndex = 7
+        Me.Button9.Text = "9"
+        Me.Button9.UseVisualStyleBackColor = True
+        '
+        'Button13
+        '
+        Me.Button13.Location = New System.Drawing.Point(147, 3)
+        Me.Button13.Name = "Button13"
+        Me.Button13.Size = New System.Drawing.Size(45, 24)
+        Me.Button13.TabIndex = 8
+        Me.Button13.Text = "÷"
+        Me.Button13.UseVisualStyleBackColor = True
+        '
+        'ButtonClear
+        '
+        Me.ButtonClear.Location = New System.Drawing.Point(195, 3)
+        Me.ButtonClear.Name = "ButtonClear"
+        Me.ButtonClear.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonClear.TabIndex = 9
+        Me.ButtonClear.Text = "C"
+        Me.ButtonClear.UseVisualStyleBackColor = True
+        '
+        'ButtonDel
+        '
+        Me.ButtonDel.Location = New System.Drawing.Point(243, 3)
+        Me.ButtonDel.Name = "ButtonDel"
+        Me.ButtonDel.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonDel.TabIndex = 10
+        Me.ButtonDel.Text = "Del"
+        Me.ButtonDel.UseVisualStyleBackColor = True
+        '
+        'ButtonMemoryClear
+        '
+        Me.ButtonMemoryClear.Location = New System.Drawing.Point(291, 3)
+        Me.ButtonMemoryClear.Name = "ButtonMemoryClear"
+        Me.ButtonMemoryClear.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMemoryClear.TabIndex = 11
+        Me.ButtonMemoryClear.Text = "MC"
+        Me.ButtonMemoryClear.UseVisualStyleBackColor = True
+        '
+        'Button4
+        '
+        Me.Button4.Location = New System.Drawing.Point(3, 29)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(45, 24)
+        Me.Button4.TabIndex = 12
+        Me.Button4.Text = "4"
+        Me.Button4.UseVisualStyleBackColor = True
+        '
+        'Button5
+        '
+        Me.Button5.Location = New System.Drawing.Point(51, 29)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(45, 24)
+        Me.Button5.TabIndex = 13
+        Me.Button5.Text = "5"
+        Me.Button5.UseVisualStyleBackColor = True
+        '
+        'Button6
+        '
+        Me.Button6.Location = New System.Drawing.Point(99, 29)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(45, 24)
+        Me.Button6.TabIndex = 14
+        Me.Button6.Text = "6"
+        Me.Button6.UseVisualStyleBackColor = True
+        '
+        'Button15
+        '
+        Me.Button15.Location = New System.Drawing.Point(147, 29)
+        Me.Button15.Name = "Button15"
+        Me.Button15.Size = New System.Drawing.Size(45, 24)
+        Me.Button15.TabIndex = 15
+        Me.Button15.Text = "x"
+        Me.Button15.UseVisualStyleBackColor = True
+        '
+        'ButtonXtoY
+        '
+        Me.ButtonXtoY.Location = New System.Drawing.Point(195, 29)
+        Me.ButtonXtoY.Name = "ButtonXtoY"
+        Me.ButtonXtoY.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonXtoY.TabIndex = 16
+        Me.ButtonXtoY.Text = "^"
+        Me.ButtonXtoY.UseVisualStyleBackColor = True
+        '
+        'ButtonInverse
+        '
+        Me.ButtonInverse.Location = New System.Drawing.Point(243, 29)
+        Me.ButtonInverse.Name = "ButtonInverse"
+        Me.ButtonInverse.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonInverse.TabIndex = 17
+        Me.ButtonInverse.Text = "1/x"
+        Me.ButtonInverse.UseVisualStyleBackColor = True
+        '
+        'ButtonMemoryRecall
+        '
+        Me.ButtonMemoryRecall.Location = New System.Drawing.Point(291, 29)
+        Me.ButtonMemoryRecall.Name = "ButtonMemoryRecall"
+        Me.ButtonMemoryRecall.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMemoryRecall.TabIndex = 18
+        Me.ButtonMemoryRecall.Text = "MR"
+        Me.ButtonMemoryRecall.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(3, 55)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(45, 24)
+        Me.Button1.TabIndex = 19
+        Me.Button1.Text = "1"
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(51, 55)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(45, 24)
+        Me.Button2.TabIndex = 20
+        Me.Button2.Text = "2"
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button3
+        '
+        Me.Button3.Location = New System.Drawing.Point(99, 55)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(45, 24)
+        Me.Button3.TabIndex = 21
+        Me.Button3.Text = "3"
+        Me.Button3.UseVisualStyleBackColor = True
+        '
+        'Button14
+        '
+        Me.Button14.Location = New System.Drawing.Point(147, 55)
+        Me.Button14.Name = "Button14"
+        Me.Button14.Size = New System.Drawing.Size(45, 24)
+        Me.Button14.TabIndex = 22
+        Me.Button14.Text = "-"
+        Me.Button14.UseVisualStyleBackColor = True
+        '
+        'ButtonPlusOrMinus
+        '
+        Me.ButtonPlusOrMinus.Location = New System.Drawing.Point(195, 55)
+        Me.ButtonPlusOrMinus.Name = "ButtonPlusOrMinus"
+        Me.ButtonPlusOrMinus.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonPlusOrMinus.TabIndex = 23
+        Me.ButtonPlusOrMinus.Text = "+/-"
+        Me.ButtonPlusOrMinus.UseVisualStyleBackColor = True
+        '
+        'ButtonConv
+        '
+        Me.ButtonConv.Location = New System.Drawing.Point(243, 55)
+        Me.ButtonConv.Name = "ButtonConv"
+        Me.ButtonConv.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonConv.TabIndex = 24
+        Me.ButtonConv.Text = "Conv"
+        Me.ButtonConv.UseVisualStyleBackColor = True
+        '
+        'ButtonMemoryInsert
+        '
+        Me.ButtonMemoryInsert.Location = New System.Drawing.Point(291, 55)
+        Me.ButtonMemoryInsert.Name = "ButtonMemoryInsert"
+        Me.ButtonMemoryInsert.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMemoryInsert.TabIndex = 25
+        Me.ButtonMemoryInsert.Text = "MS"
+        Me.ButtonMemoryInsert.UseVisualStyleBackColor = True
+        '
+        'Button10
+        '
+        Me.Button10.Location = New System.Drawing.Point(3, 81)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(45, 24)
+        Me.Button10.TabIndex = 26
+        Me.Button10.Text = "0"
+        Me.Button10.UseVisualStyleBackColor = True
+        '
+        'Button11
+        '
+        Me.Button11.Location = New System.Drawing.Point(51, 81)
+        Me.Button11.Name = "Button11"
+        Me.Button11.Size = New System.Drawing.Size(45, 24)
+        Me.Button11.TabIndex = 27
+        Me.Button11.Text = "."
+        Me.Button11.UseVisualStyleBackColor = True
+        '
+        'ButtonEquals
+        '
+        Me.ButtonEquals.Location = New System.Drawing.Point(99, 81)
+        Me.ButtonEquals.Name = "ButtonEquals"
+        Me.ButtonEquals.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonEquals.TabIndex = 28
+        Me.ButtonEquals.Text = "="
+        Me.ButtonEquals.UseVisualStyleBackColor = True
+        '
+        'Button16
+        '
+        Me.Button16.Location = New System.Drawing.Point(147, 81)
+        Me.Button16.Name = "Button16"
+        Me.Button16.Size = New System.Drawing.Size(45, 24)
+        Me.Button16.TabIndex = 29
+        Me.Button16.Text = "+"
+        Me.Button16.UseVisualStyleBackColor = True
+        '
+        'ButtonHide
+        '
+        Me.ButtonHide.Location = New System.Drawing.Point(195, 81)
+        Me.ButtonHide.Name = "ButtonHide"
+        Me.ButtonHide.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonHide.TabIndex = 30
+        Me.ButtonHide.Text = "Hide"
+        Me.ButtonHide.UseVisualStyleBackColor = True
+        '
+        'cmbDecimalPlaces
+        '
+        Me.cmbDecimalPlaces.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbDecimalPlaces.Items.AddRange(New Object() {"-", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.cmbDecimalPlaces.Location = New System.Drawing.Point(243, 82)
+        Me.cmbDecimalPlaces.Name = "cmbDecimalPlaces"
+        Me.cmbDecimalPlaces.Size = New System.Drawing.Size(45, 21)
+        Me.cmbDecimalPlaces.TabIndex = 31
+        '
+        'ButtonMemoryPlus
+        '
+        Me.ButtonMemoryPlus.Location = New System.Drawing.Point(291, 81)
+        Me.ButtonMemoryPlus.Name = "ButtonMemoryPlus"
+        Me.ButtonMemoryPlus.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMemoryPlus.TabIndex = 32
+        Me.ButtonMemoryPlus.Text = "M+"
+        Me.ButtonMemoryPlus.UseVisualStyleBackColor = True
+        '
+        'Panel5
+        '
+        Me.Panel5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Panel5.Controls.Add(Me.TextFind)
+        Me.Panel5.Controls.Add(Me.TextReplace)
+        Me.Panel5.Controls.Add(Me.ButtonReplace)
+        Me.Panel5.Controls.Add(Me.ButtonUndoReplace)
+        Me.Panel5.Controls.Add(Me.ButtonClearReplace)
+        Me.Panel5.Location = New System.Drawing.Point(0, 228)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(340, 108)
+        Me.Panel5.TabIndex = 33
+        '
+        'TextFind
+        '
+        Me.TextFind.Location = New System.Drawing.Point(3, 5)
+        Me.TextFind.Name = "TextFind"
+        Me.TextFind.Size = New System.Drawing.Size(230, 20)
+        Me.TextFind.TabIndex = 34
+        '
+        'TextReplace
+        '
+        Me.TextReplace.Location = New System.Drawing.Point(3, 31)
+        Me.TextReplace.Name = "TextReplace"
+        Me.TextReplace.Size = New System.Drawing.Size(230, 20)
+        Me.TextReplace.TabIndex = 35
+        '
+        'ButtonReplace
+        '
+        Me.ButtonReplace.Location = New System.Drawing.Point(239, 3)
+        Me.ButtonReplace.Name = "ButtonReplace"
+        Me.ButtonReplace.Size = New System.Drawing.Size(90, 23)
+        Me.ButtonReplace.TabIndex = 36
+        Me.ButtonReplace.Text = "Replace"
+        Me.ButtonReplace.UseVisualStyleBackColor = True
+        '
+        'ButtonUndoReplace
+        '
+        Me.ButtonUndoReplace.Location = New System.Drawing.Point(239, 29)
+        Me.ButtonUndoReplace.Name = "ButtonUndoReplace"
+        Me.ButtonUndoReplace.Size = New System.Drawing.Size(90, 23)
+        Me.ButtonUndoReplace.TabIndex = 37
+        Me.ButtonUndoReplace.Text = "Undo"
+        Me.ButtonUndoReplace.UseVisualStyleBackColor = True
+        '
+        'ButtonClearReplace
+        '
+        Me.ButtonClearReplace.Location = New System.Drawing.Point(239, 55)
+        Me.ButtonClearReplace.Name = "ButtonClearReplace"
+        Me.ButtonClearReplace.Size = New System.Drawing.Size(90, 23)
+        Me.ButtonClearReplace.TabIndex = 38
+        Me.ButtonClearReplace.Text = "Clear"
+        Me.ButtonClearReplace.UseVisualStyleBackColor = True
+        '
+        'Panel2
+        '
+        Me.Panel2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Panel2.Controls.Add(Me.RadioCalculator)
+        Me.Panel2.Controls.Add(Me.RadioEditor)
+        Me.Panel2.Controls.Add(Me.CheckOnTop)
+        Me.Panel2.Location = New System.Drawing.Point(340, 228)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(130, 108)
+        Me.Panel2.TabIndex = 39
+        '
+        'RadioCalculator
+        '
+        Me.RadioCalculator.Location = New System.Drawing.Point(6, 5)
+        Me.RadioCalculator.Name = "RadioCalculator"
+        Me.RadioCalculator.Size = New System.Drawing.Size(115, 20)
+        Me.RadioCalculator.TabIndex = 40
+        Me.RadioCalculator.Text = "Calculator"
+        Me.RadioCalculator.UseVisualStyleBackColor = True
+        Me.RadioCalculator.Checked = True
+        '
+        'RadioEditor
+        '
+        Me.RadioEditor.Location = New System.Drawing.Point(6, 30)
+        Me.RadioEditor.Name = "RadioEditor"
+        Me.RadioEditor.Size = New System.Drawing.Size(115, 20)
+        Me.RadioEditor.TabIndex = 41
+        Me.RadioEditor.Text = "Text"
+        Me.RadioEditor.UseVisualStyleBackColor = True
+        '
+        'CheckOnTop
+        '
+        Me.CheckOnTop.Location = New System.Drawing.Point(6, 55)
+        Me.CheckOnTop.Name = "CheckOnTop"
+        Me.CheckOnTop.Size = New System.Drawing.Size(115, 20)
+        Me.CheckOnTop.TabIndex = 42
+        Me.CheckOnTop.Text = "On Top"
+        Me.CheckOnTop.UseVisualStyleBackColor = True
+        '
+        'MonthCalendar1
+        '
+        Me.MonthCalendar1.Location = New System.Drawing.Point(9, 58)
+        Me.MonthCalendar1.Name = "MonthCalendar1"
+        Me.MonthCalendar1.TabIndex = 43
+        Me.MonthCalendar1.Visible = False
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.Filter = "Text files (*.txt)|*.txt|All files (*.*)|*.*"
+        '
+        'NotifyIcon1
+        '
+        Me.NotifyIcon1.Icon = CType(resources.GetObject("NotifyIcon1.Icon"), System.Drawing.Icon)
+        Me.NotifyIcon1.Text = "Calculator"
+        Me.NotifyIcon1.Visible = True
+        '
+        'frmKCalculator
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(640, 361)
+        Me.Controls.Add(Me.MonthCalendar1)
+        Me.Controls.Add(Me.txtScreen)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Controls.Add(Me.StatusStrip1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmKCalculator"
+        Me.Text = "Calculator"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.Panel5.ResumeLayout(False)
+        Me.Panel5.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
     Friend WithEvents txtScreen As System.Windows.Forms.TextBox
     Friend WithEvents Button10 As System.Windows.Forms.Button
     Friend WithEvents Button11 As System.Windows.Forms.Button

@@ -268,16 +268,16 @@ Partial Public Class frmKCalculator
             cOperationList(iEntryCount) = Operation
             addTextToScreen(" " & Operation & " ", False)
 
-            ' On "=", one pass per operator collapses the lists in the order ^, ÷, x, +, -.
+            ' On "=", one pass per operator collapses the lists in the order ^, ÷, x, -, +.
             ' Example: 2 + 3 x 4 = holds numbers 2, 3, 4 with operators +, x, =. The x pass leaves
             ' 2, 12 with +, =, and the + pass leaves 14 in slot 0.
             If Operation = "=" Then
-                '---carry out operations (BODMAS: powers of, divide, multiply, add, and substract---
+                '---carry out operations (BODMAS: powers of, divide, multiply, then subtract and add left to right)---
                 runOperation("^")
                 runOperation(ChrW(247))
                 runOperation("x")
-                runOperation("+")
                 runOperation("-")
+                runOperation("+")
 
                 '---get running total---
                 RunningTotal = fNumberList(0)

@@ -687,7 +687,6 @@ Partial Class frmKCalculator
         '
         'cmbDecimalPlaces
         '
-        Me.cmbDecimalPlaces.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbDecimalPlaces.Items.AddRange(New Object() {"-", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
         Me.cmbDecimalPlaces.Location = New System.Drawing.Point(243, 82)
         Me.cmbDecimalPlaces.Name = "cmbDecimalPlaces"

@@ -28,11 +28,15 @@ Module Calculator
         Return form
     End Function
 
-    ''' <summary>Each character goes through the form's KeyPress event, as typed keys do.</summary>
+    ''' <summary>
+    ''' Each character reaches ButtonEquals, which tidyUp keeps focused, as a typed key's WM_CHAR
+    ''' message; the form sees it first through KeyPreview.
+    ''' </summary>
     Sub Keys(form As frmKCalculator, text As String)
-        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Dim processKeyMessage = GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each c In text
-            onKeyPress.Invoke(form, New Object() {New KeyPressEventArgs(c)})
+            Dim keyMessage = Message.Create(form.ButtonEquals.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
+            processKeyMessage.Invoke(form.ButtonEquals, New Object() {keyMessage})
         Next
     End Sub
 

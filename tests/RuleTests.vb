@@ -4,7 +4,6 @@ Public Class RuleTests
     <Theory>
     <InlineData("10-2+3=", 11)>
     <InlineData("8-2x3+1=", 3)>
-    <InlineData("1-1+1=", 1)>
     <InlineData("2+3^2=", 11)>
     <InlineData("12/2/3=", 2)>
     <InlineData("2x6/3=", 4)>

@@ -138,7 +138,7 @@ Partial Class frmKCalculator
         '
         Me.FunctionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DegreesToolStripMenuItem, Me.RadiansToolStripMenuItem, Me.ToolStripSeparator2, Me.PiToolStripMenuItem, Me.TrigToolStripMenuItem, Me.ToolStripSeparator3, Me.LogELnToolStripMenuItem, Me.Log10ToolStripMenuItem, Me.SqRootToolStripMenuItem, Me.ToolStripSeparator4, Me.DecToHexToolStripMenuItem, Me.HexToDecToolStripMenuItem})
         Me.FunctionsToolStripMenuItem.Name = "FunctionsToolStripMenuItem"
-        Me.FunctionsToolStripMenuItem.Text = "&Functions"
+        Me.FunctionsToolStripMenuItem.Text = "Functions"
         '
         'DegreesToolStripMenuItem
         '
@@ -228,7 +228,7 @@ Partial Class frmKCalculator
         '
         Me.ConvertToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ConfigureToolStripMenuItem, Me.ReverseConversionToolStripMenuItem, Me.ToolStripSeparator5})
         Me.ConvertToolStripMenuItem.Name = "ConvertToolStripMenuItem"
-        Me.ConvertToolStripMenuItem.Text = "&Convert"
+        Me.ConvertToolStripMenuItem.Text = "Convert"
         '
         'ConfigureToolStripMenuItem
         '
@@ -255,7 +255,7 @@ Partial Class frmKCalculator
         '
         Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenHelpFileToolStripMenuItem, Me.LaunchToolStripMenuItem, Me.AboutKCalculator3ToolStripMenuItem})
         Me.HelpToolStripMenuItem1.Name = "HelpToolStripMenuItem1"
-        Me.HelpToolStripMenuItem1.Text = "&Help"
+        Me.HelpToolStripMenuItem1.Text = "Help"
         '
         'OpenHelpFileToolStripMenuItem
         '

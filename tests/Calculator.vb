@@ -30,13 +30,14 @@ Module Calculator
 
     ''' <summary>
     ''' Each character reaches ButtonEquals, which tidyUp keeps focused, as a typed key's WM_CHAR
-    ''' message; the form sees it first through KeyPreview.
+    ''' message: first to its PreProcessMessage, as the message loop does, then, when nothing took
+    ''' it there, through ProcessKeyMessage, where the form sees it first through KeyPreview.
     ''' </summary>
     Sub Keys(form As frmKCalculator, text As String)
         Dim processKeyMessage = GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each c In text
             Dim keyMessage = Message.Create(form.ButtonEquals.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)
-            processKeyMessage.Invoke(form.ButtonEquals, New Object() {keyMessage})
+            If Not form.ButtonEquals.PreProcessMessage(keyMessage) Then processKeyMessage.Invoke(form.ButtonEquals, New Object() {keyMessage})
         Next
     End Sub
 

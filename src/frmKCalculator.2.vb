@@ -230,6 +230,8 @@ Partial Public Class frmKCalculator
 
         ' Each key goes to both places: txtBuffer holds only the number being typed, while the
         ' screen keeps the whole transcript.
+        ' A second "." in the same number is ignored.
+        If chrInputKey = "." And InStr(txtBuffer, ".") > 0 Then Exit Sub
         txtScreen.AppendText(chrInputKey)
 
         txtBuffer = txtBuffer & chrInputKey
@@ -387,9 +389,9 @@ Partial Public Class frmKCalculator
 
         If txtBuffer <> "" Then
             ' Priority is typed text, then the last function result, then RunningTotal. Typed text
-            ' that is not numeric is taken as hex digits, and then the fetch also writes to the
-            ' screen and changes both buffers.
-            If IsNumeric(txtBuffer) Then
+            ' that is not numeric, or that holds E before a digit as hex 1E5 does, is taken as hex
+            ' digits, and then the fetch also writes to the screen and changes both buffers.
+            If IsNumeric(txtBuffer) And Not txtBuffer Like "*E#*" Then
                 FetchInputData = CDbl(txtBuffer)
             Else
                 ' The hex input is converted and echoed, then txtBuffer is emptied so it is not
@@ -922,10 +924,10 @@ Partial Public Class frmKCalculator
 
         '---store in the running total---
         txtBuffer = ""
-        ' Hex rounds the Double to a whole number first, so 255.4 gives "FF". The stored result is
-        ' hex text.
-        txtFunctionBuffer = fBufferData
-        addTextToScreen(" <Hex> " & txtFunctionBuffer, True)
+        ' Hex rounds the Double to a whole number first, so 255.4 gives "FF". The screen shows the
+        ' hex text; the stored result is the whole number it stands for, so the next fetch reads 255.
+        txtFunctionBuffer = CLng(fInputData)
+        addTextToScreen(" <Hex> " & fBufferData, True)
 
     End Sub
 

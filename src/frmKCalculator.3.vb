@@ -133,8 +133,9 @@ Partial Public Class frmKCalculator
     ''' </summary>
     Private Sub createMultipliersMenu()
         If createMultipliers Then Exit Sub
-        ' Any failure below, such as a missing file or a bad line, jumps to the message.
-        ' createMultipliers stays False, so the next call tries again.
+        ' Any failure below, such as a missing file or a bad line, jumps to the message, which
+        ' first closes the file if it was opened. createMultipliers stays False, so the next call
+        ' tries again.
         On Error GoTo problem
         Dim CurrentDirectory As String = My.Computer.FileSystem.CurrentDirectory
         Dim fileReader As System.IO.StreamReader
@@ -196,6 +197,7 @@ Partial Public Class frmKCalculator
 
         Exit Sub
 problem:
+        If fileReader IsNot Nothing Then fileReader.Close()
         MessageBox.Show("Ooops...An error has occured whilst building the Convert menu from the input file " & CurrentDirectory & multipliersTxt, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
@@ -353,8 +355,8 @@ problem:
     End Sub
 
     Private Sub ToolStripButtonCopyToClipboard_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonCopyToClipboard.Click
-        ' SetText throws on an empty string, so copying an empty screen fails.
-        My.Computer.Clipboard.SetText(txtScreen.Text, TextDataFormat.Text)
+        ' SetText throws on an empty string, so an empty screen leaves the clipboard as it is.
+        If txtScreen.Text <> "" Then My.Computer.Clipboard.SetText(txtScreen.Text, TextDataFormat.Text)
     End Sub
 
     Private Sub ToolStripButtonWeb61_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonWeb61.Click

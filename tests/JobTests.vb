@@ -31,6 +31,8 @@ Public Class JobTests
         Assert.Equal("1234567890.A", form.txtScreen.Text)
         Keys(form, ChrW(27))
         Assert.Equal("", form.txtScreen.Text)
+        Keys(form, "1.2.3+1=")
+        Assert.Equal("1.23 + 1 = 2.23", form.txtScreen.Text.TrimEnd())
     End Sub
 
     <Fact>
@@ -144,12 +146,16 @@ Public Class JobTests
         Keys(form, "255")
         form.DecToHexToolStripMenuItem.PerformClick()
         Assert.EndsWith(" <Hex> FF" & vbCrLf, form.txtScreen.Text)
+        Keys(form, "+1=")
+        Assert.Equal(256, Shown(form))
         Keys(form, "ff")
         form.HexToDecToolStripMenuItem.PerformClick()
         Assert.Equal(255, Shown(form))
         Keys(form, "A+1=")
         Assert.Contains(" <HexD> 10", form.txtScreen.Text)
         Assert.Equal(11, Shown(form))
+        Keys(form, "1E5+1=")
+        Assert.Equal(486, Shown(form))
     End Sub
 
     <Fact>
@@ -292,6 +298,9 @@ Public Class JobTests
     Sub Clipboard_CopyAndPasteTrimmed()
         Dim form = Start()
         Keys(form, "42")
+        form.ToolStripButtonCopyToClipboard.PerformClick()
+        Assert.Equal("42", Clipboard.GetText())
+        form.ButtonClear.PerformClick()
         form.ToolStripButtonCopyToClipboard.PerformClick()
         Assert.Equal("42", Clipboard.GetText())
         Clipboard.SetText("  pasted  ")

@@ -51,10 +51,10 @@ Partial Public Class frmKCalculator
     Private Sub Button9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button9.Click
         add_key_input_to_screen("9")
     End Sub
-    Private Sub Button10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub Button0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button0.Click
         add_key_input_to_screen("0")
     End Sub
-    Private Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub ButtonPoint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPoint.Click
         add_key_input_to_screen(".")
     End Sub
 
@@ -62,16 +62,16 @@ Partial Public Class frmKCalculator
     Private Sub ButtonEquals_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonEquals.Click
         calculate_running_total("=")
     End Sub
-    Private Sub Button13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button13.Click
+    Private Sub ButtonDivide_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonDivide.Click
         calculate_running_total(ChrW(247))
     End Sub
-    Private Sub Button14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button14.Click
+    Private Sub ButtonMinus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMinus.Click
         calculate_running_total("-")
     End Sub
-    Private Sub Button15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button15.Click
+    Private Sub ButtonMultiply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMultiply.Click
         calculate_running_total("x")
     End Sub
-    Private Sub Button16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button16.Click
+    Private Sub ButtonPlus_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonPlus.Click
         calculate_running_total("+")
     End Sub
     Private Sub ButtonXtoY_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonXtoY.Click

@@ -66,28 +66,28 @@ Partial Class frmKCalculator
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
-        Me.Button13 = New System.Windows.Forms.Button()
+        Me.ButtonDivide = New System.Windows.Forms.Button()
         Me.ButtonClear = New System.Windows.Forms.Button()
         Me.ButtonDel = New System.Windows.Forms.Button()
         Me.ButtonMemoryClear = New System.Windows.Forms.Button()
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
-        Me.Button15 = New System.Windows.Forms.Button()
+        Me.ButtonMultiply = New System.Windows.Forms.Button()
         Me.ButtonXtoY = New System.Windows.Forms.Button()
         Me.ButtonInverse = New System.Windows.Forms.Button()
         Me.ButtonMemoryRecall = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
-        Me.Button14 = New System.Windows.Forms.Button()
+        Me.ButtonMinus = New System.Windows.Forms.Button()
         Me.ButtonPlusOrMinus = New System.Windows.Forms.Button()
         Me.ButtonConv = New System.Windows.Forms.Button()
         Me.ButtonMemoryInsert = New System.Windows.Forms.Button()
-        Me.Button10 = New System.Windows.Forms.Button()
-        Me.Button11 = New System.Windows.Forms.Button()
+        Me.Button0 = New System.Windows.Forms.Button()
+        Me.ButtonPoint = New System.Windows.Forms.Button()
         Me.ButtonEquals = New System.Windows.Forms.Button()
-        Me.Button16 = New System.Windows.Forms.Button()
+        Me.ButtonPlus = New System.Windows.Forms.Button()
         Me.ButtonHide = New System.Windows.Forms.Button()
         Me.cmbDecimalPlaces = New System.Windows.Forms.ComboBox()
         Me.ButtonMemoryPlus = New System.Windows.Forms.Button()
@@ -421,28 +421,28 @@ Partial Class frmKCalculator
         Me.Panel1.Controls.Add(Me.Button7)
         Me.Panel1.Controls.Add(Me.Button8)
         Me.Panel1.Controls.Add(Me.Button9)
-        Me.Panel1.Controls.Add(Me.Button13)
+        Me.Panel1.Controls.Add(Me.ButtonDivide)
         Me.Panel1.Controls.Add(Me.ButtonClear)
         Me.Panel1.Controls.Add(Me.ButtonDel)
         Me.Panel1.Controls.Add(Me.ButtonMemoryClear)
         Me.Panel1.Controls.Add(Me.Button4)
         Me.Panel1.Controls.Add(Me.Button5)
         Me.Panel1.Controls.Add(Me.Button6)
-        Me.Panel1.Controls.Add(Me.Button15)
+        Me.Panel1.Controls.Add(Me.ButtonMultiply)
         Me.Panel1.Controls.Add(Me.ButtonXtoY)
         Me.Panel1.Controls.Add(Me.ButtonInverse)
         Me.Panel1.Controls.Add(Me.ButtonMemoryRecall)
         Me.Panel1.Controls.Add(Me.Button1)
         Me.Panel1.Controls.Add(Me.Button2)
         Me.Panel1.Controls.Add(Me.Button3)
-        Me.Panel1.Controls.Add(Me.Button14)
+        Me.Panel1.Controls.Add(Me.ButtonMinus)
         Me.Panel1.Controls.Add(Me.ButtonPlusOrMinus)
         Me.Panel1.Controls.Add(Me.ButtonConv)
         Me.Panel1.Controls.Add(Me.ButtonMemoryInsert)
-        Me.Panel1.Controls.Add(Me.Button10)
-        Me.Panel1.Controls.Add(Me.Button11)
+        Me.Panel1.Controls.Add(Me.Button0)
+        Me.Panel1.Controls.Add(Me.ButtonPoint)
         Me.Panel1.Controls.Add(Me.ButtonEquals)
-        Me.Panel1.Controls.Add(Me.Button16)
+        Me.Panel1.Controls.Add(Me.ButtonPlus)
         Me.Panel1.Controls.Add(Me.ButtonHide)
         Me.Panel1.Controls.Add(Me.cmbDecimalPlaces)
         Me.Panel1.Controls.Add(Me.ButtonMemoryPlus)
@@ -478,14 +478,14 @@ Partial Class frmKCalculator
         Me.Button9.Text = "9"
         Me.Button9.UseVisualStyleBackColor = True
         '
-        'Button13
+        'ButtonDivide
         '
-        Me.Button13.Location = New System.Drawing.Point(147, 3)
-        Me.Button13.Name = "Button13"
-        Me.Button13.Size = New System.Drawing.Size(45, 24)
-        Me.Button13.TabIndex = 8
-        Me.Button13.Text = "÷"
-        Me.Button13.UseVisualStyleBackColor = True
+        Me.ButtonDivide.Location = New System.Drawing.Point(147, 3)
+        Me.ButtonDivide.Name = "ButtonDivide"
+        Me.ButtonDivide.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonDivide.TabIndex = 8
+        Me.ButtonDivide.Text = "÷"
+        Me.ButtonDivide.UseVisualStyleBackColor = True
         '
         'ButtonClear
         '
@@ -541,14 +541,14 @@ Partial Class frmKCalculator
         Me.Button6.Text = "6"
         Me.Button6.UseVisualStyleBackColor = True
         '
-        'Button15
+        'ButtonMultiply
         '
-        Me.Button15.Location = New System.Drawing.Point(147, 29)
-        Me.Button15.Name = "Button15"
-        Me.Button15.Size = New System.Drawing.Size(45, 24)
-        Me.Button15.TabIndex = 15
-        Me.Button15.Text = "x"
-        Me.Button15.UseVisualStyleBackColor = True
+        Me.ButtonMultiply.Location = New System.Drawing.Point(147, 29)
+        Me.ButtonMultiply.Name = "ButtonMultiply"
+        Me.ButtonMultiply.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMultiply.TabIndex = 15
+        Me.ButtonMultiply.Text = "x"
+        Me.ButtonMultiply.UseVisualStyleBackColor = True
         '
         'ButtonXtoY
         '
@@ -604,14 +604,14 @@ Partial Class frmKCalculator
         Me.Button3.Text = "3"
         Me.Button3.UseVisualStyleBackColor = True
         '
-        'Button14
+        'ButtonMinus
         '
-        Me.Button14.Location = New System.Drawing.Point(147, 55)
-        Me.Button14.Name = "Button14"
-        Me.Button14.Size = New System.Drawing.Size(45, 24)
-        Me.Button14.TabIndex = 22
-        Me.Button14.Text = "-"
-        Me.Button14.UseVisualStyleBackColor = True
+        Me.ButtonMinus.Location = New System.Drawing.Point(147, 55)
+        Me.ButtonMinus.Name = "ButtonMinus"
+        Me.ButtonMinus.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonMinus.TabIndex = 22
+        Me.ButtonMinus.Text = "-"
+        Me.ButtonMinus.UseVisualStyleBackColor = True
         '
         'ButtonPlusOrMinus
         '
@@ -640,23 +640,23 @@ Partial Class frmKCalculator
         Me.ButtonMemoryInsert.Text = "MS"
         Me.ButtonMemoryInsert.UseVisualStyleBackColor = True
         '
-        'Button10
+        'Button0
         '
-        Me.Button10.Location = New System.Drawing.Point(3, 81)
-        Me.Button10.Name = "Button10"
-        Me.Button10.Size = New System.Drawing.Size(45, 24)
-        Me.Button10.TabIndex = 26
-        Me.Button10.Text = "0"
-        Me.Button10.UseVisualStyleBackColor = True
+        Me.Button0.Location = New System.Drawing.Point(3, 81)
+        Me.Button0.Name = "Button0"
+        Me.Button0.Size = New System.Drawing.Size(45, 24)
+        Me.Button0.TabIndex = 26
+        Me.Button0.Text = "0"
+        Me.Button0.UseVisualStyleBackColor = True
         '
-        'Button11
+        'ButtonPoint
         '
-        Me.Button11.Location = New System.Drawing.Point(51, 81)
-        Me.Button11.Name = "Button11"
-        Me.Button11.Size = New System.Drawing.Size(45, 24)
-        Me.Button11.TabIndex = 27
-        Me.Button11.Text = "."
-        Me.Button11.UseVisualStyleBackColor = True
+        Me.ButtonPoint.Location = New System.Drawing.Point(51, 81)
+        Me.ButtonPoint.Name = "ButtonPoint"
+        Me.ButtonPoint.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonPoint.TabIndex = 27
+        Me.ButtonPoint.Text = "."
+        Me.ButtonPoint.UseVisualStyleBackColor = True
         '
         'ButtonEquals
         '
@@ -667,14 +667,14 @@ Partial Class frmKCalculator
         Me.ButtonEquals.Text = "="
         Me.ButtonEquals.UseVisualStyleBackColor = True
         '
-        'Button16
+        'ButtonPlus
         '
-        Me.Button16.Location = New System.Drawing.Point(147, 81)
-        Me.Button16.Name = "Button16"
-        Me.Button16.Size = New System.Drawing.Size(45, 24)
-        Me.Button16.TabIndex = 29
-        Me.Button16.Text = "+"
-        Me.Button16.UseVisualStyleBackColor = True
+        Me.ButtonPlus.Location = New System.Drawing.Point(147, 81)
+        Me.ButtonPlus.Name = "ButtonPlus"
+        Me.ButtonPlus.Size = New System.Drawing.Size(45, 24)
+        Me.ButtonPlus.TabIndex = 29
+        Me.ButtonPlus.Text = "+"
+        Me.ButtonPlus.UseVisualStyleBackColor = True
         '
         'ButtonHide
         '
@@ -848,10 +848,10 @@ Partial Class frmKCalculator
     End Sub
 
     Friend WithEvents txtScreen As System.Windows.Forms.TextBox
-    Friend WithEvents Button10 As System.Windows.Forms.Button
-    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button0 As System.Windows.Forms.Button
+    Friend WithEvents ButtonPoint As System.Windows.Forms.Button
     Friend WithEvents ButtonEquals As System.Windows.Forms.Button
-    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents ButtonDivide As System.Windows.Forms.Button
     Friend WithEvents ButtonMemoryRecall As System.Windows.Forms.Button
     Friend WithEvents ButtonHide As System.Windows.Forms.Button
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
@@ -885,9 +885,9 @@ Partial Class frmKCalculator
     Friend WithEvents Button7 As System.Windows.Forms.Button
     Friend WithEvents Button8 As System.Windows.Forms.Button
     Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents Button14 As System.Windows.Forms.Button
-    Friend WithEvents Button15 As System.Windows.Forms.Button
-    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents ButtonMinus As System.Windows.Forms.Button
+    Friend WithEvents ButtonMultiply As System.Windows.Forms.Button
+    Friend WithEvents ButtonPlus As System.Windows.Forms.Button
     Friend WithEvents ButtonXtoY As System.Windows.Forms.Button
     Friend WithEvents ButtonPlusOrMinus As System.Windows.Forms.Button
     Friend WithEvents ButtonInverse As System.Windows.Forms.Button

@@ -22,7 +22,7 @@ Public Class JobTests
     <Fact>
     Sub NumberEntry_ButtonsAndKeys_BackspaceAndEsc()
         Dim form = Start()
-        For Each b In {form.Button1, form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9, form.Button10, form.Button11}
+        For Each b In {form.Button1, form.Button2, form.Button3, form.Button4, form.Button5, form.Button6, form.Button7, form.Button8, form.Button9, form.Button0, form.ButtonPoint}
             b.PerformClick()
         Next
         Keys(form, "aF")
@@ -47,7 +47,7 @@ Public Class JobTests
         Keys(form, "3")
         form.ButtonEquals.PerformClick()
         Assert.Equal(8, Shown(form))
-        form.Button16.PerformClick()
+        form.ButtonPlus.PerformClick()
         Keys(form, "1=")
         Assert.Equal(9, Shown(form))
     End Sub

@@ -447,7 +447,7 @@ Partial Public Class frmKCalculator
 
         tidyUp()
 
-        ToolStripStatusLabel1.Text = ""
+        ToolStripStatusLabelFile.Text = ""
 
     End Sub
 
@@ -642,7 +642,7 @@ Partial Public Class frmKCalculator
     End Sub
 
     'scientific calculations
-    Private Sub SinToolStripMenuItem_Click1( _
+    Private Sub SinToolStripMenuItem_Click( _
            ByVal sender As System.Object, _
            ByVal e As System.EventArgs) Handles SinToolStripMenuItem.Click
 
@@ -674,7 +674,7 @@ Partial Public Class frmKCalculator
 
     End Sub
 
-    Private Sub CosToolStripMenuItem_Click1( _
+    Private Sub CosToolStripMenuItem_Click( _
         ByVal sender As System.Object, _
         ByVal e As System.EventArgs) Handles CosToolStripMenuItem.Click
 
@@ -702,7 +702,7 @@ Partial Public Class frmKCalculator
 
     End Sub
 
-    Private Sub TanToolStripMenuItem_Click1( _
+    Private Sub TanToolStripMenuItem_Click( _
     ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles TanToolStripMenuItem.Click
 

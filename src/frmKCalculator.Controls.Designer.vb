@@ -2,7 +2,7 @@ Partial Class frmKCalculator
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents cmbDecimalPlaces As System.Windows.Forms.ComboBox
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents PanelKeypad As System.Windows.Forms.Panel
     Friend WithEvents ToolStripStatusLabelReverseConversion As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabelMemory As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents TrigToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -17,7 +17,7 @@ Partial Class frmKCalculator
     Friend WithEvents SaveToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelFile As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents SaveAsToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
     Friend WithEvents RadioCalculator As System.Windows.Forms.RadioButton
@@ -26,11 +26,11 @@ Partial Class frmKCalculator
     Friend WithEvents TextFind As System.Windows.Forms.TextBox
     Friend WithEvents TextReplace As System.Windows.Forms.TextBox
     Friend WithEvents ButtonReplace As System.Windows.Forms.Button
-    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PanelReplace As System.Windows.Forms.Panel
     Friend WithEvents ToolStripButtonCalendar As System.Windows.Forms.ToolStripButton
     Friend WithEvents MonthCalendar1 As System.Windows.Forms.MonthCalendar
     Friend WithEvents txtScrnRTF As System.Windows.Forms.RichTextBox
-    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonReload As System.Windows.Forms.ToolStripButton
     Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
     Friend WithEvents ButtonClearReplace As System.Windows.Forms.Button
     Friend WithEvents ButtonUndoReplace As System.Windows.Forms.Button
@@ -49,9 +49,9 @@ Partial Class frmKCalculator
     Friend WithEvents ToolStripButtonClear As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonPasteClipboard As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButtonCopyToClipboard As System.Windows.Forms.ToolStripButton
-    Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents ToolStripButtonWeb61 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelMode As System.Windows.Forms.Panel
+    Friend WithEvents ToolStripButtonWeb As System.Windows.Forms.ToolStripButton
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenHelpFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutKCalculator3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

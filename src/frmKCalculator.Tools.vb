@@ -206,7 +206,7 @@ problem:
         createMultipliersMenu()
     End Sub
 
-    Private Sub EditParamterFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EditParamterFileToolStripMenuItem.Click
+    Private Sub EditParameterFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles EditParameterFileToolStripMenuItem.Click
         Dim CurrentDirectory As String = My.Computer.FileSystem.CurrentDirectory
         Try
             ' Opens the file in its associated program.
@@ -231,7 +231,7 @@ problem:
             sr.Close()
 
             ' The status label holds the current file path, and Save writes back to it.
-            ToolStripStatusLabel1.Text = OpenFileDialog1.FileName.ToString
+            ToolStripStatusLabelFile.Text = OpenFileDialog1.FileName.ToString
 
             txtScreen.Text = source
             ' Switching to text mode makes the screen editable and disables Convert and Functions.
@@ -242,9 +242,9 @@ problem:
     Private Sub SaveToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToolStripButton.Click
         ' An empty label means no file yet, so Save falls back to Save As. Otherwise the label
         ' text is used as the path and that file is overwritten.
-        If ToolStripStatusLabel1.Text <> "" Then
+        If ToolStripStatusLabelFile.Text <> "" Then
             Dim fileWriter As StreamWriter
-            fileWriter = New StreamWriter(ToolStripStatusLabel1.Text)
+            fileWriter = New StreamWriter(ToolStripStatusLabelFile.Text)
             fileWriter.Write(txtScreen.Text)
             fileWriter.Close()
         Else
@@ -269,14 +269,14 @@ problem:
                 fileWriter.Close()
                 ' The label is updated only after the write, so a failed save leaves Save's target
                 ' unchanged.
-                ToolStripStatusLabel1.Text = SaveFileDialog1.FileName.ToString
+                ToolStripStatusLabelFile.Text = SaveFileDialog1.FileName.ToString
             End If
         End If
 
     End Sub
 
 
-    Private Sub ToolStripButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton1.Click
+    Private Sub ToolStripButtonReload_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonReload.Click
         ' The menu is built first because that step reads [TXTpath]. Once built it is not reread,
         ' so a changed path needs Rebuild Menu.
         createMultipliersMenu()
@@ -297,7 +297,7 @@ problem:
                 sr.Close()
 
                 ' Save now writes back to the quick reload file.
-                ToolStripStatusLabel1.Text = StoredFilePathTXT
+                ToolStripStatusLabelFile.Text = StoredFilePathTXT
                 txtScreen.Text = source
 
                 ReloadMyTXTfile = True
@@ -317,7 +317,7 @@ problem:
             keypadHidden = True
             ToolStripButtonHidePad.CheckState = CheckState.Checked
             ToolStripStatusLabelWarning.Visible = False
-            ToolStripStatusLabel1.Visible = True
+            ToolStripStatusLabelFile.Visible = True
         Else
             ' At a height of 221 or less the screen height below would be zero or negative. At 400
             ' the screen is 179 with the keypad and 287 without.
@@ -331,10 +331,10 @@ problem:
                 keypadHidden = False
                 ToolStripButtonHidePad.CheckState = CheckState.Unchecked
                 ToolStripStatusLabelWarning.Visible = False
-                ToolStripStatusLabel1.Visible = True
+                ToolStripStatusLabelFile.Visible = True
             Else
                 ToolStripStatusLabelWarning.Text = "Please resize window before showing key pad"
-                ToolStripStatusLabel1.Visible = False
+                ToolStripStatusLabelFile.Visible = False
                 ToolStripStatusLabelWarning.Visible = True
             End If
         End If
@@ -359,7 +359,7 @@ problem:
         If txtScreen.Text <> "" Then My.Computer.Clipboard.SetText(txtScreen.Text, TextDataFormat.Text)
     End Sub
 
-    Private Sub ToolStripButtonWeb61_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonWeb61.Click
+    Private Sub ToolStripButtonWeb_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonWeb.Click
         GoToWeb(webUrl)
     End Sub
 
@@ -427,24 +427,24 @@ problem:
 
 
     ''' <summary>
-    ''' Panel1 and Panel5 each belong to one mode; Panel2 is shown in both.
+    ''' PanelKeypad and PanelReplace each belong to one mode; PanelMode is shown in both.
     ''' </summary>
     Private Sub ShowCalcControls()
-        Panel1.Show()
-        Panel2.Show()
-        Panel5.Hide()
+        PanelKeypad.Show()
+        PanelMode.Show()
+        PanelReplace.Hide()
     End Sub
 
     Private Sub ShowTextControls()
-        Panel1.Hide()
-        Panel2.Show()
-        Panel5.Show()
+        PanelKeypad.Hide()
+        PanelMode.Show()
+        PanelReplace.Show()
     End Sub
 
     Private Sub HideControls()
-        Panel1.Hide()
-        Panel2.Hide()
-        Panel5.Hide()
+        PanelKeypad.Hide()
+        PanelMode.Hide()
+        PanelReplace.Hide()
     End Sub
 
 

@@ -29,10 +29,10 @@ Partial Class frmKCalculator
         Me.HexToDecToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConvertToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ConfigureToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.EditParamterFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EditParameterFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RebuildMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ReverseConversionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HelpToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OpenHelpFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LaunchToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutKCalculator3ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -45,7 +45,7 @@ Partial Class frmKCalculator
         Me.SaveToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.SaveAsToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonReload = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonCalendar = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonHidePad = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonHideCalculator = New System.Windows.Forms.ToolStripButton()
@@ -54,15 +54,15 @@ Partial Class frmKCalculator
         Me.ToolStripButtonPasteClipboard = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripButtonCopyToClipboard = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripButtonWeb61 = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripButtonWeb = New System.Windows.Forms.ToolStripButton()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.ToolStripStatusLabelDeg = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabelReverseConversion = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabelMemory = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabelMode = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.ToolStripStatusLabelFile = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabelWarning = New System.Windows.Forms.ToolStripStatusLabel()
-        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.PanelKeypad = New System.Windows.Forms.Panel()
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
         Me.Button9 = New System.Windows.Forms.Button()
@@ -91,13 +91,13 @@ Partial Class frmKCalculator
         Me.ButtonHide = New System.Windows.Forms.Button()
         Me.cmbDecimalPlaces = New System.Windows.Forms.ComboBox()
         Me.ButtonMemoryPlus = New System.Windows.Forms.Button()
-        Me.Panel5 = New System.Windows.Forms.Panel()
+        Me.PanelReplace = New System.Windows.Forms.Panel()
         Me.TextFind = New System.Windows.Forms.TextBox()
         Me.TextReplace = New System.Windows.Forms.TextBox()
         Me.ButtonReplace = New System.Windows.Forms.Button()
         Me.ButtonUndoReplace = New System.Windows.Forms.Button()
         Me.ButtonClearReplace = New System.Windows.Forms.Button()
-        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.PanelMode = New System.Windows.Forms.Panel()
         Me.RadioCalculator = New System.Windows.Forms.RadioButton()
         Me.RadioEditor = New System.Windows.Forms.RadioButton()
         Me.CheckOnTop = New System.Windows.Forms.CheckBox()
@@ -108,9 +108,9 @@ Partial Class frmKCalculator
         Me.MenuStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
-        Me.Panel1.SuspendLayout()
-        Me.Panel5.SuspendLayout()
-        Me.Panel2.SuspendLayout()
+        Me.PanelKeypad.SuspendLayout()
+        Me.PanelReplace.SuspendLayout()
+        Me.PanelMode.SuspendLayout()
         Me.SuspendLayout()
         '
         'txtScreen
@@ -128,7 +128,7 @@ Partial Class frmKCalculator
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FunctionsToolStripMenuItem, Me.ConvertToolStripMenuItem, Me.HelpToolStripMenuItem1})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FunctionsToolStripMenuItem, Me.ConvertToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(640, 24)
@@ -232,14 +232,14 @@ Partial Class frmKCalculator
         '
         'ConfigureToolStripMenuItem
         '
-        Me.ConfigureToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditParamterFileToolStripMenuItem, Me.RebuildMenuToolStripMenuItem})
+        Me.ConfigureToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditParameterFileToolStripMenuItem, Me.RebuildMenuToolStripMenuItem})
         Me.ConfigureToolStripMenuItem.Name = "ConfigureToolStripMenuItem"
         Me.ConfigureToolStripMenuItem.Text = "Configure"
         '
-        'EditParamterFileToolStripMenuItem
+        'EditParameterFileToolStripMenuItem
         '
-        Me.EditParamterFileToolStripMenuItem.Name = "EditParamterFileToolStripMenuItem"
-        Me.EditParamterFileToolStripMenuItem.Text = "Edit Parameter File"
+        Me.EditParameterFileToolStripMenuItem.Name = "EditParameterFileToolStripMenuItem"
+        Me.EditParameterFileToolStripMenuItem.Text = "Edit Parameter File"
         '
         'RebuildMenuToolStripMenuItem
         '
@@ -251,11 +251,11 @@ Partial Class frmKCalculator
         Me.ReverseConversionToolStripMenuItem.Name = "ReverseConversionToolStripMenuItem"
         Me.ReverseConversionToolStripMenuItem.Text = "Reverse Conversion"
         '
-        'HelpToolStripMenuItem1
+        'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenHelpFileToolStripMenuItem, Me.LaunchToolStripMenuItem, Me.AboutKCalculator3ToolStripMenuItem})
-        Me.HelpToolStripMenuItem1.Name = "HelpToolStripMenuItem1"
-        Me.HelpToolStripMenuItem1.Text = "Help"
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenHelpFileToolStripMenuItem, Me.LaunchToolStripMenuItem, Me.AboutKCalculator3ToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Text = "Help"
         '
         'OpenHelpFileToolStripMenuItem
         '
@@ -290,7 +290,7 @@ Partial Class frmKCalculator
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripButton, Me.SaveToolStripButton, Me.SaveAsToolStripButton, Me.toolStripSeparator, Me.ToolStripButton1, Me.ToolStripButtonCalendar, Me.ToolStripButtonHidePad, Me.ToolStripButtonHideCalculator, Me.ToolStripButtonOnTop, Me.ToolStripButtonClear, Me.ToolStripButtonPasteClipboard, Me.ToolStripButtonCopyToClipboard, Me.ToolStripSeparator6, Me.ToolStripButtonWeb61})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenToolStripButton, Me.SaveToolStripButton, Me.SaveAsToolStripButton, Me.toolStripSeparator, Me.ToolStripButtonReload, Me.ToolStripButtonCalendar, Me.ToolStripButtonHidePad, Me.ToolStripButtonHideCalculator, Me.ToolStripButtonOnTop, Me.ToolStripButtonClear, Me.ToolStripButtonPasteClipboard, Me.ToolStripButtonCopyToClipboard, Me.ToolStripSeparator6, Me.ToolStripButtonWeb})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(640, 25)
@@ -318,11 +318,11 @@ Partial Class frmKCalculator
         '
         Me.toolStripSeparator.Name = "toolStripSeparator"
         '
-        'ToolStripButton1
+        'ToolStripButtonReload
         '
-        Me.ToolStripButton1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Text = "Reload"
+        Me.ToolStripButtonReload.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonReload.Name = "ToolStripButtonReload"
+        Me.ToolStripButtonReload.Text = "Reload"
         '
         'ToolStripButtonCalendar
         '
@@ -370,15 +370,15 @@ Partial Class frmKCalculator
         '
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         '
-        'ToolStripButtonWeb61
+        'ToolStripButtonWeb
         '
-        Me.ToolStripButtonWeb61.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.ToolStripButtonWeb61.Name = "ToolStripButtonWeb61"
-        Me.ToolStripButtonWeb61.Text = "Web"
+        Me.ToolStripButtonWeb.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.ToolStripButtonWeb.Name = "ToolStripButtonWeb"
+        Me.ToolStripButtonWeb.Text = "Web"
         '
         'StatusStrip1
         '
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabelDeg, Me.ToolStripStatusLabelReverseConversion, Me.ToolStripStatusLabelMemory, Me.ToolStripStatusLabelMode, Me.ToolStripStatusLabel1, Me.ToolStripStatusLabelWarning})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripStatusLabelDeg, Me.ToolStripStatusLabelReverseConversion, Me.ToolStripStatusLabelMemory, Me.ToolStripStatusLabelMode, Me.ToolStripStatusLabelFile, Me.ToolStripStatusLabelWarning})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 339)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(640, 22)
@@ -404,10 +404,10 @@ Partial Class frmKCalculator
         Me.ToolStripStatusLabelMode.Name = "ToolStripStatusLabelMode"
         Me.ToolStripStatusLabelMode.Text = ""
         '
-        'ToolStripStatusLabel1
+        'ToolStripStatusLabelFile
         '
-        Me.ToolStripStatusLabel1.Name = "ToolStripStatusLabel1"
-        Me.ToolStripStatusLabel1.Text = ""
+        Me.ToolStripStatusLabelFile.Name = "ToolStripStatusLabelFile"
+        Me.ToolStripStatusLabelFile.Text = ""
         '
         'ToolStripStatusLabelWarning
         '
@@ -415,41 +415,41 @@ Partial Class frmKCalculator
         Me.ToolStripStatusLabelWarning.Text = ""
         Me.ToolStripStatusLabelWarning.Visible = False
         '
-        'Panel1
+        'PanelKeypad
         '
-        Me.Panel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.Controls.Add(Me.Button7)
-        Me.Panel1.Controls.Add(Me.Button8)
-        Me.Panel1.Controls.Add(Me.Button9)
-        Me.Panel1.Controls.Add(Me.ButtonDivide)
-        Me.Panel1.Controls.Add(Me.ButtonClear)
-        Me.Panel1.Controls.Add(Me.ButtonDel)
-        Me.Panel1.Controls.Add(Me.ButtonMemoryClear)
-        Me.Panel1.Controls.Add(Me.Button4)
-        Me.Panel1.Controls.Add(Me.Button5)
-        Me.Panel1.Controls.Add(Me.Button6)
-        Me.Panel1.Controls.Add(Me.ButtonMultiply)
-        Me.Panel1.Controls.Add(Me.ButtonXtoY)
-        Me.Panel1.Controls.Add(Me.ButtonInverse)
-        Me.Panel1.Controls.Add(Me.ButtonMemoryRecall)
-        Me.Panel1.Controls.Add(Me.Button1)
-        Me.Panel1.Controls.Add(Me.Button2)
-        Me.Panel1.Controls.Add(Me.Button3)
-        Me.Panel1.Controls.Add(Me.ButtonMinus)
-        Me.Panel1.Controls.Add(Me.ButtonPlusOrMinus)
-        Me.Panel1.Controls.Add(Me.ButtonConv)
-        Me.Panel1.Controls.Add(Me.ButtonMemoryInsert)
-        Me.Panel1.Controls.Add(Me.Button0)
-        Me.Panel1.Controls.Add(Me.ButtonPoint)
-        Me.Panel1.Controls.Add(Me.ButtonEquals)
-        Me.Panel1.Controls.Add(Me.ButtonPlus)
-        Me.Panel1.Controls.Add(Me.ButtonHide)
-        Me.Panel1.Controls.Add(Me.cmbDecimalPlaces)
-        Me.Panel1.Controls.Add(Me.ButtonMemoryPlus)
-        Me.Panel1.Location = New System.Drawing.Point(0, 228)
-        Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(340, 108)
-        Me.Panel1.TabIndex = 4
+        Me.PanelKeypad.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PanelKeypad.Controls.Add(Me.Button7)
+        Me.PanelKeypad.Controls.Add(Me.Button8)
+        Me.PanelKeypad.Controls.Add(Me.Button9)
+        Me.PanelKeypad.Controls.Add(Me.ButtonDivide)
+        Me.PanelKeypad.Controls.Add(Me.ButtonClear)
+        Me.PanelKeypad.Controls.Add(Me.ButtonDel)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMemoryClear)
+        Me.PanelKeypad.Controls.Add(Me.Button4)
+        Me.PanelKeypad.Controls.Add(Me.Button5)
+        Me.PanelKeypad.Controls.Add(Me.Button6)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMultiply)
+        Me.PanelKeypad.Controls.Add(Me.ButtonXtoY)
+        Me.PanelKeypad.Controls.Add(Me.ButtonInverse)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMemoryRecall)
+        Me.PanelKeypad.Controls.Add(Me.Button1)
+        Me.PanelKeypad.Controls.Add(Me.Button2)
+        Me.PanelKeypad.Controls.Add(Me.Button3)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMinus)
+        Me.PanelKeypad.Controls.Add(Me.ButtonPlusOrMinus)
+        Me.PanelKeypad.Controls.Add(Me.ButtonConv)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMemoryInsert)
+        Me.PanelKeypad.Controls.Add(Me.Button0)
+        Me.PanelKeypad.Controls.Add(Me.ButtonPoint)
+        Me.PanelKeypad.Controls.Add(Me.ButtonEquals)
+        Me.PanelKeypad.Controls.Add(Me.ButtonPlus)
+        Me.PanelKeypad.Controls.Add(Me.ButtonHide)
+        Me.PanelKeypad.Controls.Add(Me.cmbDecimalPlaces)
+        Me.PanelKeypad.Controls.Add(Me.ButtonMemoryPlus)
+        Me.PanelKeypad.Location = New System.Drawing.Point(0, 228)
+        Me.PanelKeypad.Name = "PanelKeypad"
+        Me.PanelKeypad.Size = New System.Drawing.Size(340, 108)
+        Me.PanelKeypad.TabIndex = 4
         '
         'Button7
         '
@@ -702,18 +702,18 @@ Partial Class frmKCalculator
         Me.ButtonMemoryPlus.Text = "M+"
         Me.ButtonMemoryPlus.UseVisualStyleBackColor = True
         '
-        'Panel5
+        'PanelReplace
         '
-        Me.Panel5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Panel5.Controls.Add(Me.TextFind)
-        Me.Panel5.Controls.Add(Me.TextReplace)
-        Me.Panel5.Controls.Add(Me.ButtonReplace)
-        Me.Panel5.Controls.Add(Me.ButtonUndoReplace)
-        Me.Panel5.Controls.Add(Me.ButtonClearReplace)
-        Me.Panel5.Location = New System.Drawing.Point(0, 228)
-        Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(340, 108)
-        Me.Panel5.TabIndex = 33
+        Me.PanelReplace.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PanelReplace.Controls.Add(Me.TextFind)
+        Me.PanelReplace.Controls.Add(Me.TextReplace)
+        Me.PanelReplace.Controls.Add(Me.ButtonReplace)
+        Me.PanelReplace.Controls.Add(Me.ButtonUndoReplace)
+        Me.PanelReplace.Controls.Add(Me.ButtonClearReplace)
+        Me.PanelReplace.Location = New System.Drawing.Point(0, 228)
+        Me.PanelReplace.Name = "PanelReplace"
+        Me.PanelReplace.Size = New System.Drawing.Size(340, 108)
+        Me.PanelReplace.TabIndex = 33
         '
         'TextFind
         '
@@ -756,16 +756,16 @@ Partial Class frmKCalculator
         Me.ButtonClearReplace.Text = "Clear"
         Me.ButtonClearReplace.UseVisualStyleBackColor = True
         '
-        'Panel2
+        'PanelMode
         '
-        Me.Panel2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Panel2.Controls.Add(Me.RadioCalculator)
-        Me.Panel2.Controls.Add(Me.RadioEditor)
-        Me.Panel2.Controls.Add(Me.CheckOnTop)
-        Me.Panel2.Location = New System.Drawing.Point(340, 228)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(130, 108)
-        Me.Panel2.TabIndex = 39
+        Me.PanelMode.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.PanelMode.Controls.Add(Me.RadioCalculator)
+        Me.PanelMode.Controls.Add(Me.RadioEditor)
+        Me.PanelMode.Controls.Add(Me.CheckOnTop)
+        Me.PanelMode.Location = New System.Drawing.Point(340, 228)
+        Me.PanelMode.Name = "PanelMode"
+        Me.PanelMode.Size = New System.Drawing.Size(130, 108)
+        Me.PanelMode.TabIndex = 39
         '
         'RadioCalculator
         '
@@ -819,9 +819,9 @@ Partial Class frmKCalculator
         Me.ClientSize = New System.Drawing.Size(640, 361)
         Me.Controls.Add(Me.MonthCalendar1)
         Me.Controls.Add(Me.txtScreen)
-        Me.Controls.Add(Me.Panel1)
-        Me.Controls.Add(Me.Panel5)
-        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.PanelKeypad)
+        Me.Controls.Add(Me.PanelReplace)
+        Me.Controls.Add(Me.PanelMode)
         Me.Controls.Add(Me.ToolStrip1)
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.MenuStrip1)
@@ -836,12 +836,12 @@ Partial Class frmKCalculator
         Me.ToolStrip1.PerformLayout()
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
-        Me.Panel1.ResumeLayout(False)
-        Me.Panel1.PerformLayout()
-        Me.Panel5.ResumeLayout(False)
-        Me.Panel5.PerformLayout()
-        Me.Panel2.ResumeLayout(False)
-        Me.Panel2.PerformLayout()
+        Me.PanelKeypad.ResumeLayout(False)
+        Me.PanelKeypad.PerformLayout()
+        Me.PanelReplace.ResumeLayout(False)
+        Me.PanelReplace.PerformLayout()
+        Me.PanelMode.ResumeLayout(False)
+        Me.PanelMode.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -870,7 +870,7 @@ Partial Class frmKCalculator
     Friend WithEvents HexToDecToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConvertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfigureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditParamterFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditParameterFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RebuildMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReverseConversionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator

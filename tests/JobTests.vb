@@ -9,8 +9,8 @@ Public Class JobTests
         Assert.True(form.txtScreen.ReadOnly)
         Assert.Equal("Calculator Mode", form.ToolStripStatusLabelMode.Text)
         Assert.True(form.DegreesToolStripMenuItem.Checked)
-        Assert.True(form.Panel1.Visible)
-        Assert.False(form.Panel5.Visible)
+        Assert.True(form.PanelKeypad.Visible)
+        Assert.False(form.PanelReplace.Visible)
         Dim items = form.ConvertToolStripMenuItem.DropDownItems
         Assert.Equal(3 + conversions.Length, items.Count)
         For i = 0 To conversions.Length - 1
@@ -189,8 +189,8 @@ Public Class JobTests
         Assert.False(form.txtScreen.ReadOnly)
         Assert.False(form.FunctionsToolStripMenuItem.Enabled)
         Assert.False(form.ConvertToolStripMenuItem.Enabled)
-        Assert.True(form.Panel5.Visible)
-        Assert.False(form.Panel1.Visible)
+        Assert.True(form.PanelReplace.Visible)
+        Assert.False(form.PanelKeypad.Visible)
         Assert.Equal("Text Mode", form.ToolStripStatusLabelMode.Text)
         Keys(form, "5")
         Assert.Equal("", form.txtScreen.Text)
@@ -198,8 +198,8 @@ Public Class JobTests
         Assert.True(form.txtScreen.ReadOnly)
         Assert.True(form.FunctionsToolStripMenuItem.Enabled)
         Assert.True(form.ConvertToolStripMenuItem.Enabled)
-        Assert.True(form.Panel1.Visible)
-        Assert.False(form.Panel5.Visible)
+        Assert.True(form.PanelKeypad.Visible)
+        Assert.False(form.PanelReplace.Visible)
     End Sub
 
     <Fact>
@@ -207,7 +207,7 @@ Public Class JobTests
         Dim target = Path.Combine(NewFolder(), "saved.txt")
         Dim form = Start()
         Keys(form, "1+2=")
-        form.ToolStripStatusLabel1.Text = target
+        form.ToolStripStatusLabelFile.Text = target
         form.SaveToolStripButton.PerformClick()
         Assert.Equal(form.txtScreen.Text, File.ReadAllText(target))
     End Sub
@@ -220,10 +220,10 @@ Public Class JobTests
         Dim form = Start(dir)
         File.AppendAllText(Path.Combine(dir, "Multipliers.txt"), vbLf & "[TXTpath] " & note)
         form.RebuildMenuToolStripMenuItem.PerformClick()
-        form.ToolStripButton1.PerformClick()
+        form.ToolStripButtonReload.PerformClick()
         Assert.Equal("hello", form.txtScreen.Text)
         Assert.True(form.RadioEditor.Checked)
-        Assert.Equal(note, form.ToolStripStatusLabel1.Text)
+        Assert.Equal(note, form.ToolStripStatusLabelFile.Text)
         form.txtScreen.Text = "changed"
         form.ToolStripButtonClear.PerformClick()
         Assert.Equal("", form.txtScreen.Text)
@@ -277,10 +277,10 @@ Public Class JobTests
     Sub HideKeypad_EnlargesScreenAndBack()
         Dim form = Start()
         form.ToolStripButtonHidePad.PerformClick()
-        Assert.False(form.Panel1.Visible Or form.Panel2.Visible Or form.Panel5.Visible)
+        Assert.False(form.PanelKeypad.Visible Or form.PanelMode.Visible Or form.PanelReplace.Visible)
         Assert.Equal(form.Height - 113, form.txtScreen.Height)
         form.ToolStripButtonHidePad.PerformClick()
-        Assert.True(form.Panel1.Visible And form.Panel2.Visible)
+        Assert.True(form.PanelKeypad.Visible And form.PanelMode.Visible)
         Assert.Equal(form.Height - 221, form.txtScreen.Height)
     End Sub
 

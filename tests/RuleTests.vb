@@ -35,7 +35,7 @@ Public Class RuleTests
         Assert.Equal(4, items.Count)
         Assert.Equal("Acres to m2 <4046.8564224>", items(3).Text)
         Assert.True(CType(items(3), ToolStripMenuItem).Checked)
-        form.ToolStripButton1.PerformClick()
+        form.ToolStripButtonReload.PerformClick()
         Assert.Equal("two", form.txtScreen.Text)
     End Sub
 

@@ -914,20 +914,20 @@ Partial Public Class frmKCalculator
        ByVal e As System.EventArgs) Handles DecToHexToolStripMenuItem.Click
 
         Dim fInputData As Double
-        Dim fBufferData As String
+        Dim hexText As String
 
         '---get running total---
         fInputData = FetchInputData()
 
         '---convert to hexadecimal---
-        fBufferData = Hex(fInputData)
+        hexText = Hex(fInputData)
 
         '---store in the running total---
         txtBuffer = ""
         ' Hex rounds the Double to a whole number first, so 255.4 gives "FF". The screen shows the
         ' hex text; the stored result is the whole number it stands for, so the next fetch reads 255.
         txtFunctionBuffer = CLng(fInputData)
-        addTextToScreen(" <Hex> " & fBufferData, True)
+        addTextToScreen(" <Hex> " & hexText, True)
 
     End Sub
 
@@ -1003,21 +1003,21 @@ Partial Public Class frmKCalculator
         ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) _
         Handles ConvertToolStripMenuItem.DropDownItemClicked
 
-        Dim checked As String
-        checked = e.ClickedItem.Text
+        Dim clickedText As String
+        clickedText = e.ClickedItem.Text
 
         '---multipliers conversions---
-        If checked.Contains("<") And checked.Contains(">") Then
+        If clickedText.Contains("<") And clickedText.Contains(">") Then
             ' Items whose text holds "<" and ">" are conversions, and only one stays checked. The
             ' previous item is unchecked, the buffer converted, and then the clicked item is
             ' stored and checked.
             checkedConversionItem.Checked = False 'switch off last checked menu item
-            ConvertCurrentBuffer(checked) 'run code if a new is selected
+            ConvertCurrentBuffer(clickedText) 'run code if a new is selected
             checkedConversionItem = e.ClickedItem 'store clicked element
             checkedConversionItem.Checked = True 'switch on new checked menu item
 
             '---reverse conversion flag---
-        ElseIf checked = "Reverse Conversion" Then
+        ElseIf clickedText = "Reverse Conversion" Then
             ' The flag, the menu check and the status label are switched together.
             If bReverseConversion Then
                 '---reverse conversion flag---

@@ -8,20 +8,20 @@ Partial Public Class frmKCalculator
 
     Private Sub ConvertCurrentBuffer(ByVal ClickedItem As Object)
         Dim Multiplier As Double
-        Dim a As String
+        Dim conversionName As String
         Dim Multiplicand As Double
         Dim Product As Double
         ' An empty item means no conversion is chosen; the value passes through with multiplier 1
         ' and label "1".
         If ClickedItem = "" Then 'this is the original 'default calc screen
-            a = "1"
+            conversionName = "1"
             Multiplier = 1
         Else 'Calculate the current value on the screen
             ' The item text must contain "<" before ">". For "Inches to cm <2.54>" the name is
             ' "Inches to cm" and the multiplier is 2.54. Items built by createMultipliersMenu
             ' always have this form.
-            a = CType(ClickedItem.Substring(0, ClickedItem.IndexOf("<")), String)
-            a = a.Trim(" ")
+            conversionName = CType(ClickedItem.Substring(0, ClickedItem.IndexOf("<")), String)
+            conversionName = conversionName.Trim(" ")
             ' The conversion uses the current culture, so the decimal separator in the parameter
             ' file must match it.
             Multiplier = CType(ClickedItem.Substring(ClickedItem.IndexOf("<") + 1, (ClickedItem.IndexOf(">") - ClickedItem.IndexOf("<") - 1)), Double)
@@ -31,7 +31,7 @@ Partial Public Class frmKCalculator
         ' or NaN, because Double division does not throw.
         If bReverseConversion Then
             Product = Multiplicand / Multiplier
-            a = a & " (Inv)"
+            conversionName = conversionName & " (Inv)"
         Else
             Product = Multiplicand * Multiplier
         End If
@@ -42,7 +42,7 @@ Partial Public Class frmKCalculator
         txtBuffer = ""
         ' Implicit Double-to-String conversion, again in the current culture.
         txtFunctionBuffer = Product
-        addTextToScreen(" <" & a & "> " & txtFunctionBuffer, True)
+        addTextToScreen(" <" & conversionName & "> " & txtFunctionBuffer, True)
         LastUsedConversion = CType(ClickedItem, String)
 
     End Sub
@@ -81,14 +81,14 @@ Partial Public Class frmKCalculator
     Private Sub ButtonReplace_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonReplace.Click
         ' Snapshot for undo, separate from the system clipboard. It is the single undo level and
         ' is overwritten on every press.
-        textClipBoard = txtScreen.Text
+        textBeforeReplace = txtScreen.Text
         findText = TextFind.Text
         replaceText = TextReplace.Text
 
         ' String.Replace throws on an empty search string, hence the guard. Matching is ordinal
         ' and case-sensitive, and every occurrence is replaced.
         If findText.Length > 0 Then
-            txtScreen.Text = textClipBoard.Replace(findText, replaceText)
+            txtScreen.Text = textBeforeReplace.Replace(findText, replaceText)
             replaceTextOperation = True
         End If
     End Sub
@@ -101,7 +101,7 @@ Partial Public Class frmKCalculator
     Private Sub ButtonUndoReplace_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonUndoReplace.Click
         ' Restores the text as it was at the last Replace press; any typing since then is
         ' discarded.
-        txtScreen.Text = textClipBoard
+        txtScreen.Text = textBeforeReplace
     End Sub
 
     Private Sub ToolStripButtonCalendar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonCalendar.Click
@@ -141,8 +141,8 @@ Partial Public Class frmKCalculator
         Dim fileReader As System.IO.StreamReader
         ' No separator is inserted, so multipliersTxt must start with one.
         fileReader = My.Computer.FileSystem.OpenTextFileReader(CurrentDirectory & multipliersTxt)
-        Dim stringReader As String
-        Dim a As String
+        Dim fileLine As String
+        Dim itemText As String
         Dim mItem As ToolStripMenuItem
 
         ' The first three Convert entries are fixed and kept. Everything after them is removed by
@@ -157,27 +157,27 @@ Partial Public Class frmKCalculator
         ' START.  THIS PART CREATES THE CONVERT MENU.  ANYTHING WITH <> OR [] ARE PARAMETERS, ANYTHING ELSE ARE USER COMMENTS STRAIGHT THROUGH
 
         Do While fileReader.Peek <> -1
-            stringReader = fileReader.ReadLine()
-            If stringReader.Length > 0 Then
+            fileLine = fileReader.ReadLine()
+            If fileLine.Length > 0 Then
                 ' A "[TXTpath]" line sets the quick reload file; if several appear, the last one
                 ' wins.
-                If stringReader.StartsWith("[TXTpath]") Then
-                    StoredFilePathTXT = stringReader.Replace("[TXTpath]", "").Trim
+                If fileLine.StartsWith("[TXTpath]") Then
+                    StoredFilePathTXT = fileLine.Replace("[TXTpath]", "").Trim
                 Else
                     ' Lines without both brackets are comments and are skipped.
-                    If stringReader.Contains("<") And stringReader.Contains(">") Then
+                    If fileLine.Contains("<") And fileLine.Contains(">") Then
                         'This is how to add multiples into the conversion calculator
-                        If IsNumeric(stringReader.Substring(stringReader.IndexOf("<") + 1, (stringReader.IndexOf(">") - stringReader.IndexOf("<") - 1))) Then 'Check value between < and > is a numeric conversion, because otherwise it is user chosen text which is stored in the conversion file for ease of selection by the user
+                        If IsNumeric(fileLine.Substring(fileLine.IndexOf("<") + 1, (fileLine.IndexOf(">") - fileLine.IndexOf("<") - 1))) Then 'Check value between < and > is a numeric conversion, because otherwise it is user chosen text which is stored in the conversion file for ease of selection by the user
                             ' Only lines whose text between the first "<" and the first ">" is
                             ' numeric become items. The text is cut after ">", so "Miles to km
                             ' <1.609344> road" shows as "Miles to km <1.609344>". A ">" before the
                             ' first "<" gives a negative length and lands in the error handler.
-                            a = stringReader.Substring(0, stringReader.IndexOf(">") + 1)
-                            mItem = ConvertToolStripMenuItem.DropDownItems.Add(a)
+                            itemText = fileLine.Substring(0, fileLine.IndexOf(">") + 1)
+                            mItem = ConvertToolStripMenuItem.DropDownItems.Add(itemText)
                             ' The first valid item becomes the checked default and
                             ' LastUsedConversion.
                             If Not bSet Then
-                                LastUsedConversion = a 'sets the first item in the Convert menu at runtime
+                                LastUsedConversion = itemText 'sets the first item in the Convert menu at runtime
                                 bSet = True
                                 checkedConversionItem = mItem
 

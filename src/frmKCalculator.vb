@@ -78,7 +78,7 @@ Partial Public Class frmKCalculator
     Dim findText As String
     Dim replaceText As String
     Dim replaceTextOperation As Boolean
-    Dim textClipBoard As String
+    Dim textBeforeReplace As String
     Dim keypadHidden As Boolean
 
 End Class

@@ -213,9 +213,9 @@ Partial Public Class frmKCalculator
 
                 ' Backspace deletes the last typed character; Esc clears both the calculation and
                 ' the screen.
-                Case Chr(8)
+                Case ChrW(Keys.Back)
                     Delete_last_key_input_from_screen()
-                Case Chr(27)
+                Case ChrW(Keys.Escape)
 
                     ClearCalculator(True)
 
@@ -385,8 +385,6 @@ Partial Public Class frmKCalculator
     '---get input data---
     Public Function FetchInputData()
 
-        '0)HexToDec conversion
-
         If txtBuffer <> "" Then
             ' Priority is typed text, then the last function result, then RunningTotal. Typed text
             ' that is not numeric, or that holds E before a digit as hex 1E5 does, is taken as hex
@@ -412,7 +410,7 @@ Partial Public Class frmKCalculator
     Private Sub addTextToScreen(ByVal Text As Object, ByVal CrFlag As Object)
 
         If CrFlag Then
-            txtScreen.AppendText(Text & Chr(13) & Chr(10))
+            txtScreen.AppendText(Text & vbCrLf)
         Else
             txtScreen.AppendText(Text)
         End If

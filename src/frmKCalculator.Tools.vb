@@ -20,13 +20,13 @@ Partial Public Class frmKCalculator
             ' The item text must contain "<" before ">". For "Inches to cm <2.54>" the name is
             ' "Inches to cm" and the multiplier is 2.54. Items built by createMultipliersMenu
             ' always have this form.
-            conversionName = CType(ClickedItem.Substring(0, ClickedItem.IndexOf("<")), String)
+            conversionName = ClickedItem.Substring(0, ClickedItem.IndexOf("<"))
             conversionName = conversionName.Trim(" ")
             ' The conversion uses the current culture, so the decimal separator in the parameter
             ' file must match it.
             Multiplier = CType(ClickedItem.Substring(ClickedItem.IndexOf("<") + 1, (ClickedItem.IndexOf(">") - ClickedItem.IndexOf("<") - 1)), Double)
         End If
-        Multiplicand = CType(FetchInputData(), Double)
+        Multiplicand = FetchInputData()
         ' Reverse mode divides instead: 5.08 with 2.54 gives 2. A zero multiplier gives Infinity
         ' or NaN, because Double division does not throw.
         If bReverseConversion Then
@@ -43,7 +43,7 @@ Partial Public Class frmKCalculator
         ' Implicit Double-to-String conversion, again in the current culture.
         txtFunctionBuffer = Product
         addTextToScreen(" <" & conversionName & "> " & txtFunctionBuffer, True)
-        LastUsedConversion = CType(ClickedItem, String)
+        LastUsedConversion = ClickedItem
 
     End Sub
 
